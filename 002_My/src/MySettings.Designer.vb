@@ -38,5 +38,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.caldebex.com/Service1.asmx")>  _
+        Public ReadOnly Property bVirtualKeyLib_com_caldebex_www_Service1() As String
+            Get
+                Return CType(Me("bVirtualKeyLib_com_caldebex_www_Service1"),String)
+            End Get
+        End Property
     End Class
 End Namespace
